@@ -523,15 +523,15 @@ Public Class Form1
     End Sub
 
     ' -------------- gestione delle prove --------------
-    Private Sub TB1prova_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TB1prova_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TB1prova.MouseDoubleClick
         TB1prova.Text = La_tot.Text
     End Sub
 
-    Private Sub TB2prova_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TB2prova_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TB2prova.MouseDoubleClick
         TB2prova.Text = La_tot.Text
     End Sub
 
-    Private Sub TB3prova_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB3prova_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB3prova.DoubleClick
         TB3prova.Text = La_tot.Text
     End Sub
 
@@ -567,15 +567,15 @@ Public Class Form1
 
 
 
-    Private Sub TB_A2_P1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_A2_P1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB_A2_P1.DoubleClick
         TB_A2_P1.Text = La_tot.Text
     End Sub
 
-    Private Sub TB_A2_P2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_A2_P2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB_A2_P2.DoubleClick
         TB_A2_P2.Text = La_tot.Text
     End Sub
 
-    Private Sub TB_A2_P3_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_A2_P3_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB_A2_P3.DoubleClick
         TB_A2_P3.Text = La_tot.Text
     End Sub
 
