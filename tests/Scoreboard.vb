@@ -36,6 +36,7 @@ Public Class Scoreboard
         Start(fresh:=True)
     End Sub
 
+    ' Mono shows a message box as a form of its own, its text in msgbox_text
     Private Sub AnswerBoxes(sender As Object, e As EventArgs)
         For Each box In Application.OpenForms.OfType(Of Form).Where(Function(f) TypeOf f IsNot Form1).ToList
             SyncLock Boxes
