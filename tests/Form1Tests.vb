@@ -25,6 +25,14 @@ Public Class Form1Tests
         Assert.True(B.WaitFor(Function() Text("La_tot") = "240"))
     End Sub
 
+    ' figures typed into judge boxes 1, 2 … then Ricalcola
+    Private Sub Ricalcola(ParamArray figures() As String)
+        For i = 0 To figures.Length - 1
+            B.Type("TBUdg" & (i + 1), figures(i))
+        Next
+        B.Click("BT_ricalcola")
+    End Sub
+
     <Fact>
     Public Sub Start_WithNoCfg_WritesDefaultsShowsAddressAndListens()
         B.Start(fresh:=True)
@@ -97,9 +105,7 @@ Public Class Form1Tests
         Assert.True(B.WaitFor(Function() Text("La_tot") = "Blu"))
         Assert.Equal({"BLU", "BLU", "RED"}, {Text("TBUdg1"), Text("TBUdg2"), Text("TBUdg3")})
         B.Setup(3, ed:=True)
-        B.Type("TBUdg1", "60")
-        B.Type("TBUdg2", "40")
-        B.Click("BT_ricalcola")
+        Ricalcola("60", "40")
         Assert.Equal("Red", Text("La_tot"))
     End Sub
 
@@ -115,10 +121,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub Ricalcola_TotalsTheFiguresTypedIntoTheJudgeBoxes()
         B.Setup(3)
-        B.Type("TBUdg1", "80")
-        B.Type("TBUdg2", "70")
-        B.Type("TBUdg3", "90")
-        B.Click("BT_ricalcola")
+        Ricalcola("80", "70", "90")
         Assert.Equal("240", Text("La_tot"))
     End Sub
 
