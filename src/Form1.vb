@@ -68,7 +68,7 @@ Public Class Form1
 
 
         Try
-            Dim Fs As New StreamReader(Application.StartupPath & "\FormeMU-FS.CFG")
+            Using Fs As New StreamReader(Application.StartupPath & "\FormeMU-FS.CFG")
 
             NArbitri = Fs.ReadLine
             If NArbitri = 5 Then
@@ -95,7 +95,7 @@ Public Class Form1
             CK_FS.Checked = CBool(Fs.ReadLine)
             TB_Deduz.Visible = CK_FS.Checked
             LB_deduz.Visible = CK_FS.Checked
-            Fs.Close()
+            End Using
         Catch ex As Exception
             Default_values()
 

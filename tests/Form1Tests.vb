@@ -42,6 +42,10 @@ Public Class Form1Tests
         Assert.Equal(Net.Dns.GetHostName, Text("L_nomePC"))
         Dim judge As New Peer(B, 8888)
         Assert.Equal("1", Text("Label2"))
+        ' a line that cannot be read: the defaults are written over it
+        B.Start(cfg:="tre" & vbCrLf)
+        Assert.True(B.BoxSeen("Connettere tutti i terminali degli arbitri"))
+        Assert.Equal({"5", "False", "False", "False", "False"}, File.ReadAllLines(Scoreboard.CfgPath))
     End Sub
 
     <Fact>

@@ -46,8 +46,9 @@ Public Class Scoreboard
         Next
     End Sub
 
-    ' Closes the window, as a user does, and starts the program again (fresh: with no FormeMU-FS.CFG).
-    Public Sub Start(Optional fresh As Boolean = False)
+    ' Closes the window, as a user does, and starts the program again (fresh: with no FormeMU-FS.CFG,
+    ' cfg: with this FormeMU-FS.CFG).
+    Public Sub Start(Optional fresh As Boolean = False, Optional cfg As String = Nothing)
         For Each terminal In Judges.Values
             terminal.Client.Close()
         Next
@@ -62,6 +63,7 @@ Public Class Scoreboard
                    Next
                End If
                If fresh Then File.Delete(CfgPath)
+               If cfg IsNot Nothing Then File.WriteAllText(CfgPath, cfg)
                Form = New Form1
                Form.Show()
            End Sub)
