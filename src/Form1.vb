@@ -615,6 +615,7 @@ Public Class Form1
         RadioButton2.Checked = True
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\FormeMU-FS.CFG", NArbitri & vbNewLine, False)
         CKB_gest_Gara.Checked = False
+        GesGara = CKB_gest_Gara.Checked
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\FormeMU-FS.CFG", CKB_gest_Gara.Checked & vbNewLine, True)
         CB_forme_alt.Checked = False
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\FormeMU-FS.CFG", CB_forme_alt.Checked & vbNewLine, True)
