@@ -262,6 +262,8 @@ Public Class Form1
             Voti(0) = 0
             Voti(1) = 0
             Voti(2) = 0
+            Voti(3) = 0
+            Voti(4) = 0
             VotoTutti = False
             FeedBack()
         End If
