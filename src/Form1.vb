@@ -62,7 +62,7 @@ Public Class Form1
         Dim NomePC As String = Dns.GetHostName
         L_nomePC.Text = NomePC
         Dim myip As IPHostEntry = Dns.GetHostEntry(Dns.GetHostName())
-        Dim sIP As String = myip.AddressList(0).ToString()
+        Dim sIP As String = If(Array.Find(myip.AddressList, Function(a) a.AddressFamily = AddressFamily.InterNetwork), myip.AddressList(0)).ToString()
         Dim theIP As IPAddress = IPAddress.Parse(sIP)
         L_IP.Text = sIP
 
