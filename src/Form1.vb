@@ -323,7 +323,7 @@ Public Class Form1
     End Sub
 
     '-------------------- manda dati per il FeedBack --------------------------------
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_feedback.Click
+    Private Sub Bt_feedback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_feedback.Click
         '------------------------------------------ montaggio dei dati  ----------------------------
         Call FeedBack()
     End Sub
