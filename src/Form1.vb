@@ -35,10 +35,8 @@ Public Class Form1
 
     ' ------------------------------------------------------------------------
     Private Sub Form1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        Dim KeyCode As Int16 = eventArgs.KeyCode
-        Dim Shift As Int16 = eventArgs.KeyData \ &H10000
-        Select Case KeyCode
-            Case System.Windows.Forms.Keys.Menu
+        Select Case eventArgs.KeyCode
+            Case Keys.Menu
                 GroupBox_param.Visible = Not GroupBox_param.Visible
             Case Keys.F2
             Case Keys.F3
@@ -330,14 +328,12 @@ Public Class Form1
 
     ' ------------------------------------------------------
     Private Sub FeedBack()
-        Dim VOtoTotale As String = ""
+        Dim VotoTotale As String = ""
         For i As Integer = 0 To NArbitri - 1
-            VOtoTotale = VOtoTotale & Votazione(i)
+            VotoTotale = VotoTotale & Votazione(i)
         Next i
-        Dim Feed_b() As Byte = System.Text.Encoding.UTF8.GetBytes(VOtoTotale)
-        Dim ind As Short
+        Dim Feed_b() As Byte = System.Text.Encoding.UTF8.GetBytes(VotoTotale)
         For j As Integer = 0 To UBound(cliente)
-            ind = j
             Try
                 flusso(j).Write(Feed_b, 0, Feed_b.Length)
             Catch ex As Exception
@@ -347,16 +343,13 @@ Public Class Form1
     End Sub
     ' ------------------------------------------------------
     Private Sub Memo()
-        Dim VOtoTotale As String = ""
         My.Computer.FileSystem.WriteAllText(Nome_file, "--- Forma n°" & NumUpDown_forma.Text & vbNewLine, True)
         My.Computer.FileSystem.WriteAllText(Nome_file, DateString & "  " & TimeString & " " & TB_categoria.Text & " " & TB_Nome.Text & vbNewLine, True)
         For i As Integer = 1 To NArbitri
             My.Computer.FileSystem.WriteAllText(Nome_file, "Arb." & i.ToString & "  voti:" & Votazione(i - 1) & vbNewLine, True)
-            VOtoTotale = VOtoTotale & "Arb." & i.ToString & "  voti:" & Votazione(i - 1) & "/"
         Next i
         My.Computer.FileSystem.WriteAllText(Nome_file, " Totale : " & La_tot.Text & vbNewLine, True)
         My.Computer.FileSystem.WriteAllText(Nome_file, " Note : " & TB_Note.Text & vbNewLine, True)
-        VOtoTotale = VOtoTotale & TB_Note.Text
         My.Computer.FileSystem.WriteAllText(Nome_file, "____________________________________________________________________________" & vbNewLine, True)
 
     End Sub
