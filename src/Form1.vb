@@ -60,9 +60,8 @@ Public Class Form1
         Dim NomePC As String = Dns.GetHostName
         L_nomePC.Text = NomePC
         Dim myip As IPHostEntry = Dns.GetHostEntry(Dns.GetHostName())
-        Dim sIP As String = If(Array.Find(myip.AddressList, Function(a) a.AddressFamily = AddressFamily.InterNetwork), myip.AddressList(0)).ToString()
-        Dim theIP As IPAddress = IPAddress.Parse(sIP)
-        L_IP.Text = sIP
+        Dim theIP As IPAddress = If(Array.Find(myip.AddressList, Function(a) a.AddressFamily = AddressFamily.InterNetwork), myip.AddressList(0))
+        L_IP.Text = theIP.ToString()
 
 
         Try
@@ -90,7 +89,7 @@ Public Class Form1
             GesGara = CKB_gest_Gara.Checked
             CB_forme_alt.Checked = Fs.ReadLine
             CK_ED.Checked = Fs.ReadLine
-            CK_FS.Checked = CBool(Fs.ReadLine)
+            CK_FS.Checked = Fs.ReadLine
             TB_Deduz.Visible = CK_FS.Checked
             LB_deduz.Visible = CK_FS.Checked
             End Using
