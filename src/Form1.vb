@@ -398,64 +398,64 @@ Public Class Form1
     '--------------------------- sottoprog. stesso nome per ricalcolo------------------------------
     Private Sub Calcola()
         If CK_ED.Checked Then 'se e' Eliminazione diretta
-            Dim U1, U2 As Int16
-            U1 = 0 : U2 = 0
+            Dim VotiBlu, VotiRed As Int16
+            VotiBlu = 0 : VotiRed = 0
             If Voti(0) = 0 Then
                 TBUdg1.Text = ""
             ElseIf Voti(0) > 50 Then
                 TBUdg1.Text = "BLU"
                 TBUdg1.ForeColor = Color.Blue
-                U1 = U1 + 1
+                VotiBlu = VotiBlu + 1
             Else
                 TBUdg1.Text = "RED"
                 TBUdg1.ForeColor = Color.Red
-                U2 = U2 + 1
+                VotiRed = VotiRed + 1
             End If
             If Voti(1) = 0 Then
                 TBUdg2.Text = ""
             ElseIf Voti(1) > 50 Then
                 TBUdg2.Text = "BLU"
                 TBUdg2.ForeColor = Color.Blue
-                U1 = U1 + 1
+                VotiBlu = VotiBlu + 1
             Else
                 TBUdg2.Text = "RED"
                 TBUdg2.ForeColor = Color.Red
-                U2 = U2 + 1
+                VotiRed = VotiRed + 1
             End If
             If Voti(2) = 0 Then
                 TBUdg3.Text = ""
             ElseIf Voti(2) > 50 Then
                 TBUdg3.Text = "BLU"
                 TBUdg3.ForeColor = Color.Blue
-                U1 = U1 + 1
+                VotiBlu = VotiBlu + 1
             Else
                 TBUdg3.Text = "RED"
                 TBUdg3.ForeColor = Color.Red
-                U2 = U2 + 1
+                VotiRed = VotiRed + 1
             End If
             If Voti(3) = 0 Then
                 TBUdg4.Text = ""
             ElseIf Voti(3) > 50 Then
                 TBUdg4.Text = "BLU"
                 TBUdg4.ForeColor = Color.Blue
-                U1 = U1 + 1
+                VotiBlu = VotiBlu + 1
             Else
                 TBUdg4.Text = "RED"
                 TBUdg4.ForeColor = Color.Red
-                U2 = U2 + 1
+                VotiRed = VotiRed + 1
             End If
             If Voti(4) = 0 Then
                 TBUdg5.Text = ""
             ElseIf Voti(4) > 50 Then
                 TBUdg5.Text = "BLU"
                 TBUdg5.ForeColor = Color.Blue
-                U1 = U1 + 1
+                VotiBlu = VotiBlu + 1
             Else
                 TBUdg5.Text = "RED"
                 TBUdg5.ForeColor = Color.Red
-                U2 = U2 + 1
+                VotiRed = VotiRed + 1
             End If
-            If U1 > U2 Then
+            If VotiBlu > VotiRed Then
                 La_tot.Text = "Blu"
                 La_tot.BackColor = Color.Blue
                 La_tot.ForeColor = Color.GreenYellow
