@@ -588,16 +588,16 @@ Public Class Form1
         Dim lvwItem As ListViewItem
         ListView1.Items.Clear()
         Dim processes() As Process
-        Dim Process As Process
+        Dim proc As Process
         processes = Process.GetProcessesByName(nomeprogcod)
-        For Each Process In processes
-            lvwItem = Me.ListView1.Items.Add(Process.MainWindowTitle)
-            lvwItem.SubItems.Add(Process.Id.ToString)
+        For Each proc In processes
+            lvwItem = Me.ListView1.Items.Add(proc.MainWindowTitle)
+            lvwItem.SubItems.Add(proc.Id.ToString)
         Next
         Try
-            For Each Process In processes
-                Process.CloseMainWindow()
-                Process.WaitForExit()
+            For Each proc In processes
+                proc.CloseMainWindow()
+                proc.WaitForExit()
             Next
         Catch ex As NullReferenceException
 
