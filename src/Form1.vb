@@ -492,7 +492,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         If RadioButton1.Checked Then
             NArbitri = 3
             TBUdg4.Visible = False
@@ -504,7 +504,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked Then
             NArbitri = 5
             TBUdg4.Visible = True
