@@ -86,7 +86,6 @@ Public Class Form1
                 Lba5.Visible = False
             End If
             CKB_gest_Gara.Checked = Fs.ReadLine
-            GesGara = CKB_gest_Gara.Checked
             CB_forme_alt.Checked = Fs.ReadLine
             CK_ED.Checked = Fs.ReadLine
             CK_FS.Checked = Fs.ReadLine
@@ -115,6 +114,7 @@ Public Class Form1
         TB_A2_P3.Visible = CB_forme_alt.Checked
         Label7.Visible = CB_forme_alt.Checked
         servitore = New TcpListener(theIP, 8888)
+        GesGara = CKB_gest_Gara.Checked
         If CKB_gest_Gara.Checked Then
             servitoreGG = New TcpListener(theIP, 8887)
             servitoreGG.Start()
@@ -609,7 +609,6 @@ Public Class Form1
         RadioButton2.Checked = True
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\FormeMU-FS.CFG", NArbitri & vbNewLine, False)
         CKB_gest_Gara.Checked = False
-        GesGara = CKB_gest_Gara.Checked
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\FormeMU-FS.CFG", CKB_gest_Gara.Checked & vbNewLine, True)
         CB_forme_alt.Checked = False
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\FormeMU-FS.CFG", CB_forme_alt.Checked & vbNewLine, True)
